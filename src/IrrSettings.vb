@@ -95,6 +95,9 @@ Public Class IrrSettings
 
     End Sub
     Private Sub IrrSettings_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+        ' The designer's chkCombine.Checked = True raises CheckedChanged, which overwrites
+        ' CombineLines in memory. Reload puts back the saved values before anything below saves.
+        My.Settings.Reload()
         ' Setting SelectedItem raises SelectedValueChanged. That fills the server boxes with the
         ' chain's defaults and saves. The lines below then put back the saved server names, so
         ' they must run after this one.
