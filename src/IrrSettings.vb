@@ -35,10 +35,10 @@ Public Class IrrSettings
             End If
             If Not txtServerNameDb.Text = "" Then : My.Settings("ServerNameDB") = txtServerNameDb.Text
             End If
-            ' An empty item count or scan timer keeps the previously saved value.
-            If Not txtItemAmount.Text = "" Then : My.Settings("ItemAmount") = CInt(txtItemAmount.Text)
+            ' An empty or non-numeric item count or scan timer keeps the previously saved value.
+            If IsNumeric(txtItemAmount.Text) Then : My.Settings("ItemAmount") = CInt(txtItemAmount.Text)
             End If
-            If Not txtScanTimer.Text = "" Then : My.Settings("ScanTimer") = CInt(txtScanTimer.Text)
+            If IsNumeric(txtScanTimer.Text) Then : My.Settings("ScanTimer") = CInt(txtScanTimer.Text)
             End If
 
             'Headoffice - for exe/database name uses
@@ -150,13 +150,14 @@ Public Class IrrSettings
 
         ' An empty string means the browse dialog was cancelled.
         txtServerName.Text = GetNetworkFolders(oFolderBrowserDialog)
+        oFolderBrowserDialog.Dispose()
 
         If Not txtServerName.Text = "" Then
             ' This removes every "\\" in the path, not just the leading one.
             StrServerName = Replace(txtServerName.Text, "\\", "")
-            ' The path is cut at its first backslash, so only the host is kept. For example,
+            ' The path is cut at its first backslash, if any, so only the host is kept. For example,
             ' "\\srv\share\dir" becomes "srv\share\dir", then "srv", and then "\\srv".
-            StrServerName = Strings.Left(StrServerName, InStr(StrServerName, "\") - 1)
+            StrServerName = Split(StrServerName, "\")(0)
             StrServerName = "\\" & StrServerName
             txtServerName.Text = StrServerName
             ' The server name is kept in memory at once. It is persisted when Save is called.
@@ -172,10 +173,11 @@ Public Class IrrSettings
         Dim oFolderBrowserDialog As New FolderBrowserDialog
 
         txtServerNameDb.Text = GetNetworkFolders(oFolderBrowserDialog)
+        oFolderBrowserDialog.Dispose()
 
         If Not txtServerNameDb.Text = "" Then
             StrServerName = Replace(txtServerNameDb.Text, "\\", "")
-            StrServerName = Strings.Left(StrServerName, InStr(StrServerName, "\") - 1)
+            StrServerName = Split(StrServerName, "\")(0)
             StrServerName = "\\" & StrServerName
             txtServerNameDb.Text = StrServerName
             My.Settings("ServerNameDB") = txtServerNameDb.Text

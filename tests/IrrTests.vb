@@ -133,6 +133,14 @@ Public Class IrrTests
         Assert.Equal(Color.FromArgb(31, 25, 25), main.PicLogo.BackColor)
         Assert.NotNull(main.PicLogo.Image)
         Assert.Equal("Ready to scan.", main.tssInfo2.Text)
+
+        dialog = OpenDialog()
+        dialog.txtItemAmount.Text = "many"
+        dialog.txtScanTimer.Text = "soon"
+        dialog.ButSave.PerformClick()
+        My.Settings.Reload()
+        Assert.Equal(42, My.Settings.ItemAmount)
+        Assert.Equal(250, My.Settings.ScanTimer)
     End Sub
 
     <Fact>
