@@ -189,9 +189,7 @@ Public Class IrrSettings
     End Sub
     Private Sub ComboBoxDB_SelectedValueChanged(sender As Object, e As EventArgs) Handles ComboBoxDB.SelectedValueChanged
 
-        ' Is compares object references, not text. It matches because the items are the same
-        ' literal strings added in the designer.
-        If ComboBoxDB.SelectedItem Is "Peltevo" Then
+        If ComboBoxDB.SelectedItem = "Peltevo" Then
             txtServerName.Text = "\\fileserver.example"
             txtServerNameDb.Text = "\\dbserver1.example"
             ComboBoxDBFile.SelectedItem = "Trader.FDB"
@@ -206,7 +204,7 @@ Public Class IrrSettings
             My.Settings.FileNameDB = ComboBoxDBFile.Text
             My.Settings.Save()
 
-        ElseIf ComboBoxDB.SelectedItem Is "MELVILIA" Then
+        ElseIf ComboBoxDB.SelectedItem = "MELVILIA" Then
             txtServerName.Text = "\\fileserver.example"
             txtServerNameDb.Text = "\\dbserver2.example"
             ComboBoxDBFile.SelectedItem = "TraderMELVILIA.FDB"
@@ -219,7 +217,7 @@ Public Class IrrSettings
             My.Settings.Save()
 
 
-        ElseIf ComboBoxDB.SelectedItem Is "ART" Then
+        ElseIf ComboBoxDB.SelectedItem = "ART" Then
             txtServerName.Text = "\\fileserver.example"
             txtServerNameDb.Text = "\\dbserver3.example"
             ComboBoxDBFile.SelectedItem = "TraderART.FDB"
