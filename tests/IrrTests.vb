@@ -1,6 +1,7 @@
 ''' <summary>
-''' One test for each job of IRR, through IrrSettings and the default instance IrrMainForm, with
-''' the real My.Settings reset before each test. A timer closes every "Error" box and counts it.
+''' Tests of what IRR's settings dialog and main window do, through IrrSettings and the default
+''' instance IrrMainForm, with the real My.Settings reset before each test. A timer closes every
+''' "Error" box and counts it.
 ''' </summary>
 Public Class IrrTests
     Implements IDisposable
